@@ -81,6 +81,7 @@ Public Class HpglViewer
         If Not (serialPort Is Nothing) Then
             If serialPort.PortName = selectedPort Then
                 serialPort.Close()
+                serialPort = Nothing
                 LabelStatus.Text = "Closed serial port " & selectedPort
                 Exit Sub
             End If
@@ -127,6 +128,7 @@ Public Class HpglViewer
         If count < 0 Then count = 0
         Array.Copy(incomingData, 0, currentFile, currentFileIndex, count)
         currentFileIndex += count
+        logWindow.TextBoxLog.AppendText(Encoding.ASCII.GetString(incomingData, 0, count))
         LabelStatus.Text = "Received " & currentFileIndex & " bytes"
     End Sub
 
@@ -320,6 +322,12 @@ Public Class HpglViewer
         ' and again when centring.
         canvasHeight = PanelCanvas.Height - PanelStatus.Height
         If canvasWidth <= 0 Or canvasHeight <= 0 Then Exit Sub
+        ' A quarter turn trades the canvas' width and height for the fit.
+        If plotRotate Mod 180 = 90 Then
+            Dim w As Integer = canvasWidth
+            canvasWidth = canvasHeight
+            canvasHeight = w
+        End If
 
 
         If plotScale Is Nothing Then Exit Sub
@@ -377,6 +385,12 @@ Public Class HpglViewer
 
         'revert across the y axis to correct the direction
         plotBitmap.RotateFlip(RotateFlipType.Rotate180FlipX)
+        ' Then the turn (0-270 maps to RotateNoneFlipNone-Rotate270FlipNone) and the reflections.
+        ' libgdiplus frees a drawn bitmap twice when turning it, so a copy is turned.
+        plotBitmap = plotBitmap.Clone(New Rectangle(Point.Empty, plotBitmap.Size), plotBitmap.PixelFormat)
+        plotBitmap.RotateFlip(CType(plotRotate \ 90, RotateFlipType))
+        If MirrorToolStripMenuItem.Checked Then plotBitmap.RotateFlip(RotateFlipType.RotateNoneFlipX)
+        If FlipToolStripMenuItem.Checked Then plotBitmap.RotateFlip(RotateFlipType.RotateNoneFlipY)
     End Sub
 
     Private Sub PanelCanvas_Paint(sender As Object, e As PaintEventArgs) Handles PanelCanvas.Paint
@@ -455,19 +469,27 @@ Public Class HpglViewer
     End Sub
 
     Private Sub RotateCwToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RotateCwToolStripMenuItem.Click
-
+        plotRotate = (plotRotate + 90) Mod 360
+        PaintPlot()
+        PanelCanvas.Invalidate()
     End Sub
 
     Private Sub RotateCcwToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RotateCcwToolStripMenuItem.Click
-
+        plotRotate = (plotRotate + 270) Mod 360
+        PaintPlot()
+        PanelCanvas.Invalidate()
     End Sub
 
     Private Sub MirrorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MirrorToolStripMenuItem.Click
-
+        MirrorToolStripMenuItem.Checked = Not MirrorToolStripMenuItem.Checked
+        PaintPlot()
+        PanelCanvas.Invalidate()
     End Sub
 
     Private Sub FlipToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FlipToolStripMenuItem.Click
-
+        FlipToolStripMenuItem.Checked = Not FlipToolStripMenuItem.Checked
+        PaintPlot()
+        PanelCanvas.Invalidate()
     End Sub
 
     Private Sub CommunicationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PortToolStripMenuItem.Click
@@ -476,5 +498,13 @@ Public Class HpglViewer
 
     Private Sub RawDataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RawDataToolStripMenuItem.Click
         logWindow.Show()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
+        MessageBox.Show(Text & vbCrLf & "Version " & My.Application.Info.Version.ToString, "About " & Text)
     End Sub
 End Class
