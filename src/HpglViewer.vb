@@ -385,10 +385,12 @@ Public Class HpglViewer
 
         'revert across the y axis to correct the direction
         plotBitmap.RotateFlip(RotateFlipType.Rotate180FlipX)
-        ' Then the turn (0-270 maps to RotateNoneFlipNone-Rotate270FlipNone) and the reflections.
+        ' Then the turn (90-270 maps to Rotate90FlipNone-Rotate270FlipNone) and the reflections.
         ' libgdiplus frees a drawn bitmap twice when turning it, so a copy is turned.
-        plotBitmap = plotBitmap.Clone(New Rectangle(Point.Empty, plotBitmap.Size), plotBitmap.PixelFormat)
-        plotBitmap.RotateFlip(CType(plotRotate \ 90, RotateFlipType))
+        If plotRotate <> 0 Then
+            plotBitmap = plotBitmap.Clone(New Rectangle(Point.Empty, plotBitmap.Size), plotBitmap.PixelFormat)
+            plotBitmap.RotateFlip(CType(plotRotate \ 90, RotateFlipType))
+        End If
         If MirrorToolStripMenuItem.Checked Then plotBitmap.RotateFlip(RotateFlipType.RotateNoneFlipX)
         If FlipToolStripMenuItem.Checked Then plotBitmap.RotateFlip(RotateFlipType.RotateNoneFlipY)
     End Sub
