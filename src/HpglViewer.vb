@@ -171,6 +171,12 @@ Public Class HpglViewer
         l.points.Add(startPoint)
         l.points.Add(endPoint)
         plotElements.Add(l)
+        ' The end of each line widens the bounds too, so the corners inside a polyline stay on the
+        ' plot.
+        If endPoint.X < plotDimensions(0) Then plotDimensions(0) = endPoint.X
+        If endPoint.X > plotDimensions(1) Then plotDimensions(1) = endPoint.X
+        If endPoint.Y < plotDimensions(2) Then plotDimensions(2) = endPoint.Y
+        If endPoint.Y > plotDimensions(3) Then plotDimensions(3) = endPoint.Y
     End Sub
 
     ''' <summary>
@@ -180,12 +186,12 @@ Public Class HpglViewer
         Dim d As Command
         d.command = Action.Unknown
         d.parameters = New List(Of Integer)
-        ' An empty section, such as the one after a trailing ';', returns Unknown with no
-        ' parameters.
+        ' Leading whitespace, such as the line break after a ';', is skipped. An empty section,
+        ' such as the one after a trailing ';', returns Unknown with no parameters.
+        s = s.TrimStart()
         If s.Length < 2 Then Return d
 
-        ' Matching is case-sensitive and needs the mnemonic as the first two characters, so a
-        ' section starting with whitespace or a newline is Unknown.
+        ' Matching is case-sensitive and needs the mnemonic as the first two characters.
         Select Case s.Substring(0, 2)
             Case "IN" : d.command = Action.Initialize
             Case "SC" : d.command = Action.Scale
@@ -259,39 +265,41 @@ Public Class HpglViewer
                     End If
                 Case Action.PenDown
                     pendown = True
-                    ' PD draws only with exactly two values, taken as absolute. Any other count
-                    ' just lowers the pen.
-                    If command.parameters.Count = 2 Then
-                        endPoint = New Point(command.parameters.Item(0), command.parameters.Item(1))
+                    ' PD draws to each x,y pair in turn, taken as relative after PR and as absolute
+                    ' otherwise. Without a pair it just lowers the pen.
+                    For i As Integer = 0 To command.parameters.Count - 2 Step 2
+                        endPoint = New Point(command.parameters.Item(i), command.parameters.Item(i + 1))
+                        If relative Then endPoint.Offset(startPoint)
                         PlotLine(pen, startPoint, endPoint)
                         startPoint = endPoint
-                    End If
+                    Next
                 Case Action.PenUp
                     pendown = False
-                    If command.parameters.Count = 2 Then
-                        endPoint = New Point(command.parameters.Item(0), command.parameters.Item(1))
+                    For i As Integer = 0 To command.parameters.Count - 2 Step 2
+                        endPoint = New Point(command.parameters.Item(i), command.parameters.Item(i + 1))
+                        If relative Then endPoint.Offset(startPoint)
                         startPoint = endPoint
-                    End If
+                    Next
                 Case Action.PlotAbsolute
                     relative = False
-                    If command.parameters.Count = 2 Then
-                        endPoint = New Point(command.parameters.Item(0), command.parameters.Item(1))
+                    For i As Integer = 0 To command.parameters.Count - 2 Step 2
+                        endPoint = New Point(command.parameters.Item(i), command.parameters.Item(i + 1))
                         If pendown Then
                             PlotLine(pen, startPoint, endPoint)
                         End If
                         startPoint = endPoint
-                    End If
+                    Next
                 Case Action.PlotRelative
                     relative = True
-                    If command.parameters.Count = 2 Then
+                    For i As Integer = 0 To command.parameters.Count - 2 Step 2
                         ' Relative moves offset the current position, e.g. at (100,50), "PR10,-20"
                         ' goes to (110,30).
-                        endPoint = New Point((startPoint.X + command.parameters.Item(0)), (startPoint.Y + command.parameters.Item(1)))
+                        endPoint = New Point((startPoint.X + command.parameters.Item(i)), (startPoint.Y + command.parameters.Item(i + 1)))
                         If pendown Then
                             PlotLine(pen, startPoint, endPoint)
                         End If
                         startPoint = endPoint
-                    End If
+                    Next
                 Case Else
             End Select
             ' The bounding box follows the pen position after every section, including pen-up
@@ -303,12 +311,10 @@ Public Class HpglViewer
             If startPoint.Y > plotDimensions(3) Then plotDimensions(3) = startPoint.Y
         Next
 
-        ' Without a four-value SC, the box's width and height become the upper scale limits, while
-        ' the lower limits stay 0 from PlotInitialize. Empty input gives a width of 0, which makes
-        ' PaintPlot exit.
+        ' Without a four-value SC, the box itself, in the same order, becomes the scale limits.
+        ' Empty input gives a width of 0, which makes PaintPlot exit.
         If Not hpglScaleSet Then
-            plotScale(1) = plotDimensions(1) - plotDimensions(0)
-            plotScale(3) = plotDimensions(3) - plotDimensions(2)
+            plotScale = plotDimensions.Clone()
         End If
     End Sub
 
@@ -345,18 +351,20 @@ Public Class HpglViewer
 
         If keepAspect Then
             ' Canvas 640x479 with plot 4000x2000: plotAspect 2 > 1.34, so canvasHeight becomes 320
-            ' and both scales are 0.16.
+            ' and both scales are about 0.16.
             If plotAspect > canvasAspect Then   'plot is wider
                 canvasHeight = canvasWidth / plotAspect
             Else
                 canvasWidth = canvasHeight * plotAspect
             End If
         End If
-        Dim widthScale As Double = canvasWidth / plotWidth
-        Dim heightScale As Double = canvasHeight / plotHeight
+        ' The upper scale limits land on the last pixel, not one past it.
+        Dim widthScale As Double = (canvasWidth - 1) / plotWidth
+        Dim heightScale As Double = (canvasHeight - 1) / plotHeight
         Debug.Print($"widthScale: {widthScale}, heightScale: {heightScale}")
 
         'create the bitmap
+        If plotBitmap IsNot Nothing Then plotBitmap.Dispose()
         plotBitmap = New Bitmap(canvasWidth, canvasHeight, PixelFormat.Format24bppRgb)
 
         'damn! this line will take care of the canvas for us but will create an image that is flipped in the wrong direction with ints current 
@@ -375,20 +383,24 @@ Public Class HpglViewer
             ' Pen numbers index the theme directly. Pen 0 draws in the background colour, and
             ' numbers outside 0-7 are not drawn.
             If l.pen < 0 OrElse l.pen >= plotTheme.Length Then Continue For
-            ' Coordinates are multiplied by the scale without subtracting the lower scale limits.
-            ' Anything past the bitmap edge is clipped.
-            Dim p1 As New Point(l.points(0).X * widthScale, l.points(0).Y * heightScale)
-            Dim p2 As New Point(l.points(1).X * widthScale, l.points(1).Y * heightScale)
+            ' Coordinates are counted from the lower scale limits. Anything past the bitmap edge
+            ' is clipped.
+            Dim p1 As New Point((l.points(0).X - plotScale(0)) * widthScale, (l.points(0).Y - plotScale(2)) * heightScale)
+            Dim p2 As New Point((l.points(1).X - plotScale(0)) * widthScale, (l.points(1).Y - plotScale(2)) * heightScale)
             pn.Color = plotTheme(l.pen)
             g.DrawLine(pn, p1, p2)
         Next
+        g.Dispose()
+        pn.Dispose()
 
         'revert across the y axis to correct the direction
         plotBitmap.RotateFlip(RotateFlipType.Rotate180FlipX)
         ' Then the turn (90-270 maps to Rotate90FlipNone-Rotate270FlipNone) and the reflections.
         ' libgdiplus frees a drawn bitmap twice when turning it, so a copy is turned.
         If plotRotate <> 0 Then
-            plotBitmap = plotBitmap.Clone(New Rectangle(Point.Empty, plotBitmap.Size), plotBitmap.PixelFormat)
+            Dim drawn As Bitmap = plotBitmap
+            plotBitmap = drawn.Clone(New Rectangle(Point.Empty, drawn.Size), drawn.PixelFormat)
+            drawn.Dispose()
             plotBitmap.RotateFlip(CType(plotRotate \ 90, RotateFlipType))
         End If
         If MirrorToolStripMenuItem.Checked Then plotBitmap.RotateFlip(RotateFlipType.RotateNoneFlipX)
@@ -398,7 +410,7 @@ Public Class HpglViewer
     Private Sub PanelCanvas_Paint(sender As Object, e As PaintEventArgs) Handles PanelCanvas.Paint
         If plotBitmap Is Nothing Then Exit Sub
 
-        Dim g As Graphics = PanelCanvas.CreateGraphics
+        Dim g As Graphics = e.Graphics
         ' Centres the bitmap, with fractional offsets rounded by the Point conversion.
         Dim x = (PanelCanvas.Width - plotBitmap.Width) / 2
         Dim y = (PanelCanvas.Height - plotBitmap.Height - PanelStatus.Height) / 2

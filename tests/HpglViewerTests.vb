@@ -82,14 +82,22 @@ Public Class HpglViewerTests
 
     <Fact>
     Public Sub OpenFileDrawsThePlotFittedToTheCanvas()
-        Dim path = OpenText("IN;SP2;PU0,0;PD400,0;PD400,100;")
+        ' One polyline round a 400 x 100 frame, back to where it began.
+        Dim path = OpenText("IN;SP2;PU0,0;PD400,0,400,100,0,100,0,0;")
         Assert.Equal("Opened file " & path, Status())
-        Assert.Equal(2, Lines().Count)
+        Assert.Equal(4, Lines().Count)
         Assert.Equal(New Point(400, 100), Lines()(1).points(1))
-        ' 400 x 100 fills the canvas' width, the aspect kept.
+        ' 400 x 100 fills the canvas' width, the aspect kept, with the frame's right and top sides
+        ' on the last column and row.
         Dim canvas = CType(Member("PanelCanvas"), Panel)
         Assert.Equal(canvas.Width, Plot().Width)
         Assert.InRange(Plot().Height, canvas.Width \ 4, canvas.Width \ 4 + 1)
+        Assert.NotEqual(Color.White.ToArgb(), Plot().GetPixel(Plot().Width - 1, Plot().Height \ 2).ToArgb())
+        Assert.NotEqual(Color.White.ToArgb(), Plot().GetPixel(Plot().Width \ 2, 0).ToArgb())
+
+        ' Negative coordinates count from the lowest, so a line in the lower left stays there.
+        OpenText("IN;SP1;PU-400,-100;PD-300,-75;")
+        Assert.True(Ink(Plot()).X < 0.5 And Ink(Plot()).Y > 0.5)
 
         CallPrivate("OpenFile", path & ".missing")
         Assert.Equal("Could not open file " & path & ".missing", Status())
@@ -150,7 +158,7 @@ Public Class HpglViewerTests
     <Fact>
     Public Sub RotateTurnsAQuarterAndStaysFitted()
         OpenText(LowerLeftLine)
-        Dim first = Plot()
+        Dim first = New Bitmap(Plot())
         Click("RotateCwToolStripMenuItem")
         ' A clockwise quarter turn takes the lower left to the upper left, and the wide plot
         ' becomes tall, still inside the canvas.
@@ -166,7 +174,7 @@ Public Class HpglViewerTests
     <Fact>
     Public Sub MirrorAndFlipReflectAndToggleBack()
         OpenText(LowerLeftLine)
-        Dim first = Plot()
+        Dim first = New Bitmap(Plot())
         Assert.True(Ink(first).X < 0.5 And Ink(first).Y > 0.5)
         Click("MirrorToolStripMenuItem")
         Assert.True(Ink(Plot()).X > 0.5)
@@ -227,5 +235,11 @@ Public Class HpglViewerTests
         CallPrivate("ParseData", "PD500,500;IN;SC0,1000,0,800;PD5,5;")
         Assert.Equal({0, 1000, 0, 800}, CType(Member("plotScale"), Integer()))
         Assert.Single(Lines())
+
+        ' Line breaks after a ';' are skipped, and after PR the pairs of PD are relative.
+        CallPrivate("PlotInitialize")
+        CallPrivate("ParseData", "PU10,10;" & vbCrLf & "PR;" & vbCrLf & "PD5,0,0,5;")
+        Assert.Equal(2, Lines().Count)
+        Assert.Equal(New Point(15, 15), Lines()(1).points(1))
     End Sub
 End Class
