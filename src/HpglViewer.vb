@@ -418,7 +418,7 @@ Public Class HpglViewer
         g.DrawImage(plotBitmap, p)      'effectly centers the images
     End Sub
 
-    Private Sub HPGL_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub HpglViewer_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         PaintPlot()
         PanelCanvas.Invalidate()
     End Sub
@@ -506,7 +506,7 @@ Public Class HpglViewer
         PanelCanvas.Invalidate()
     End Sub
 
-    Private Sub CommunicationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PortToolStripMenuItem.Click
+    Private Sub PortToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PortToolStripMenuItem.Click
 
     End Sub
 
