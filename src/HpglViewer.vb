@@ -209,8 +209,7 @@ Public Class HpglViewer
         ' "PA100,200" yields PlotAbsolute with [100,200]. Parts that fail to parse are dropped,
         ' which shifts the remaining values left.
         Dim ss() As String = s.Split(",")
-        Dim sp As String = "" ' Single Parameter
-        For Each sp In ss
+        For Each sp As String In ss ' Single Parameter
             Dim x As Integer = 0
             If Integer.TryParse(sp, x) Then d.parameters.Add(x)
         Next
@@ -410,12 +409,11 @@ Public Class HpglViewer
     Private Sub PanelCanvas_Paint(sender As Object, e As PaintEventArgs) Handles PanelCanvas.Paint
         If plotBitmap Is Nothing Then Exit Sub
 
-        Dim g As Graphics = e.Graphics
         ' Centres the bitmap, with fractional offsets rounded by the Point conversion.
         Dim x = (PanelCanvas.Width - plotBitmap.Width) / 2
         Dim y = (PanelCanvas.Height - plotBitmap.Height - PanelStatus.Height) / 2
         Dim p As New Point(x, y)
-        g.DrawImage(plotBitmap, p)      'effectly centers the images
+        e.Graphics.DrawImage(plotBitmap, p)      'effectly centers the images
     End Sub
 
     Private Sub HpglViewer_Resize(sender As Object, e As EventArgs) Handles Me.Resize
