@@ -1,4 +1,4 @@
-' One test a job of ../shared/jobs.md, through the form's own code, then the parser's rules.
+' One test for each of the program's jobs, through the form's own code, then the parser's rules.
 Public Class HpglViewerTests
     Implements IDisposable
 
